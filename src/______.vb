@@ -1,0 +1,157 @@
+Imports System.IO
+Public Class 対応タイトル
+    Private Sub Form4_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ListView_KSS.BeginUpdate()
+
+        Dim srTitle As StringReader
+        srTitle = New StringReader(My.Resources.GG_sgc)
+
+        Dim strLine As String
+        ' The first read skips the header row and the second reads the first data row.
+        strLine = srTitle.ReadLine
+        strLine = srTitle.ReadLine
+
+        Dim Title As String
+        Dim Work As String
+        Dim Model As String
+        Dim Manufacturer As String
+        Dim SaleDate As String
+        Dim BGM As String
+        Dim SE As String
+        Dim PCM As String
+        Dim ALL As String
+
+        Dim i As Integer = 1
+        Dim strCnt As String = ""
+        Do Until IsNothing(strLine)
+            ' Every row must have at least 38 tab-separated fields, or the indexing below throws.
+            Dim DataArray() As String = strLine.Split(vbTab)
+
+            Dim IndexNo As String = DataArray(0)
+            Title = DataArray(1)
+            Dim KanaTitle As String = DataArray(2)
+            Dim GRA As String = DataArray(3)
+            Dim COR As String = DataArray(4)
+            Work = DataArray(5)
+            Dim BoxNo As String = DataArray(6)
+            Model = DataArray(7)
+            Manufacturer = DataArray(8)
+            SaleDate = DataArray(9)
+            PCM = DataArray(10)
+            Dim Genre As String = DataArray(11)
+            ALL = DataArray(12)
+            BGM = DataArray(13)
+            SE = DataArray(14)
+            Dim Column15 As String = DataArray(15)
+            Dim Column16 As String = DataArray(16)
+            Dim Column17 As String = DataArray(17)
+
+            Dim CC As String = DataArray(18)
+            Dim CW As String = DataArray(19)
+            Dim GP As String = DataArray(20)
+            Dim GT As String = DataArray(21)
+
+            Dim CD As String = DataArray(22)
+            Dim CS As String = DataArray(23)
+            Dim GS As String = DataArray(24)
+            Dim RL As String = DataArray(25)
+
+            Dim HH As String = DataArray(26)
+            Dim BD As String = DataArray(27)
+            Dim TOM As String = DataArray(28)
+            Dim TC As String = DataArray(29)
+            Dim CP As String = DataArray(30)
+            Dim OH As String = DataArray(31)
+            Dim CH As String = DataArray(32)
+            Dim RC As String = DataArray(33)
+            Dim COWB As String = DataArray(34)
+
+            Dim DO1 As String = DataArray(35)
+            Dim DO2 As String = DataArray(36)
+            Dim DO3 As String = DataArray(37)
+
+
+            ' Only rows whose second field is "〇" are listed. The displayed title comes from Work.
+            If Title = "〇" Then
+                ' Zero-padding keeps text sorting in numeric order, e.g. 7 becomes "0007", up to
+                ' 9999.
+                strCnt = i.ToString.PadLeft(4, "0")
+                ' The table stores counts in hex, e.g. "1A" shows as 26.
+                Dim iALL As Integer = System.Convert.ToInt32(ALL, 16)
+                Dim iBGM As Integer = System.Convert.ToInt32(BGM, 16)
+                Dim iSE As Integer = System.Convert.ToInt32(SE, 16)
+
+                ' Position in this array decides which header each value appears under.
+                Dim Lvstr() As String = {strCnt, Work, iBGM, iSE, iALL, PCM, SaleDate, Model, Manufacturer}
+
+                Dim lvitem As New ListViewItem(Lvstr)
+
+                ListView_KSS.Items.Add(lvitem)
+
+                i += 1
+            End If
+
+            strLine = srTitle.ReadLine
+
+        Loop
+
+        srTitle.Close()
+
+        'リストに対応タイトルの一覧を表示
+        ListView_KSS.EndUpdate()
+        ' This throws if no row was marked.
+        ListView_KSS.Items(0).Selected = True
+        ListView_KSS.Select()
+
+    End Sub
+
+    ''ColumnHeaderをクリックした時の動作
+    Private Sub ListView_NES_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView_KSS.ColumnClick
+        ' Static keeps one direction flag per column (0 to 8) between clicks, so each column
+        ' toggles on its own.
+        Static OderFlg(8) As Integer
+
+        If OderFlg(e.Column) = 0 Then
+            ' Assigning a sorter sorts the list immediately.
+            Me.ListView_KSS.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
+            OderFlg(e.Column) = 1
+        Else
+            Me.ListView_KSS.ListViewItemSorter = New ListViewItemComparer(e.Column, 1)
+            OderFlg(e.Column) = 0
+        End If
+
+    End Sub
+
+    ''クラスの定義
+    Public Class ListViewItemComparer
+        Implements System.Collections.IComparer
+        Private col As Integer
+        Private sort As Integer
+
+        Public Sub New()
+
+            col = 0
+            sort = 0
+        End Sub
+
+        Public Sub New(ByVal column As Integer, sortflg As Integer)
+
+            col = column
+            sort = sortflg
+        End Sub
+
+        ''' <summary>
+        ''' Columns are compared as text with culture rules, so numeric columns sort "10" before
+        ''' "9".
+        ''' </summary>
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
+            Dim returnVal As Integer
+            If sort = 0 Then
+                returnVal = String.Compare(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
+            Else
+                returnVal = -String.Compare(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
+            End If
+            Return returnVal
+        End Function
+    End Class
+End Class
