@@ -90,6 +90,9 @@ Partial Class Form1
         Me.保存設定ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.対応タイトルToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.一括作成ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.デバッグToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.コマンドパッチ表示ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.がんばれゴエモンToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -719,7 +722,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.保存設定ToolStripMenuItem1, Me.対応タイトルToolStripMenuItem1, Me.一括作成ToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.保存設定ToolStripMenuItem1, Me.対応タイトルToolStripMenuItem1, Me.一括作成ToolStripMenuItem, Me.デバッグToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(386, 24)
@@ -743,6 +746,22 @@ Partial Class Form1
         Me.一括作成ToolStripMenuItem.Name = "一括作成ToolStripMenuItem"
         Me.一括作成ToolStripMenuItem.Size = New System.Drawing.Size(67, 20)
         Me.一括作成ToolStripMenuItem.Text = "一括作成"
+        '
+        'デバッグToolStripMenuItem
+        '
+        Me.デバッグToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.コマンドパッチ表示ToolStripMenuItem, Me.がんばれゴエモンToolStripMenuItem})
+        Me.デバッグToolStripMenuItem.Name = "デバッグToolStripMenuItem"
+        Me.デバッグToolStripMenuItem.Text = "デバッグ"
+        '
+        'コマンドパッチ表示ToolStripMenuItem
+        '
+        Me.コマンドパッチ表示ToolStripMenuItem.Name = "コマンドパッチ表示ToolStripMenuItem"
+        Me.コマンドパッチ表示ToolStripMenuItem.Text = "コマンド パッチ表示"
+        '
+        'がんばれゴエモンToolStripMenuItem
+        '
+        Me.がんばれゴエモンToolStripMenuItem.Name = "がんばれゴエモンToolStripMenuItem"
+        Me.がんばれゴエモンToolStripMenuItem.Text = "がんばれゴエモン 町BGM"
         '
         'Form1
         '
@@ -845,5 +864,7 @@ Partial Class Form1
     Friend WithEvents RadioButton_BGM As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton_ALL As System.Windows.Forms.RadioButton
     Friend WithEvents 一括作成ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents コマンドパッチ表示ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents がんばれゴエモンToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -1279,7 +1279,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub コマンドパッチ表示ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub コマンドパッチ表示ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles コマンドパッチ表示ToolStripMenuItem.Click
         コマンドパッチ.Show()
     End Sub
 
@@ -1292,7 +1292,7 @@ Public Class Form1
         dlg.ShowDialog(Me)
     End Sub
 
-    Private Sub がんばれゴエモンToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub がんばれゴエモンToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles がんばれゴエモンToolStripMenuItem.Click
         Dim dlg As New メドレーゴエモン
         dlg.ShowDialog(Me)
     End Sub

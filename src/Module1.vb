@@ -12,8 +12,8 @@ Module Module1
     Public COM_一括() As String
     Public PACH_一括() As String
 
-    Public COM_FM() As String
-    Public PACH_FM() As String
+    Public COM_FM() As String = {}
+    Public PACH_FM() As String = {""}
 
 
     ''' <summary>
