@@ -43,16 +43,17 @@ Public Class 作成Tests
     End Sub
 
     <Fact>
-    Public Sub 二行のタイトル_後の行のコマンドとパッチも加わりBGMは選べない()
+    Public Sub 二行のタイトル_後の行のコマンドとパッチも加わりBGMは選べず保存ダイアログで保存する()
         Dim 先 As String = 作業フォルダ()
         固定フォルダに保存(先)
+        My.Settings.保存フォルダ選択 = True
         Dim f As Form1 = 開く()
         f.RadioButton_BGM.Checked = True
         ドロップ(f, Path.Combine(データ, "sample_split.gg"))
         Assert.False(f.RadioButton_BGM.Enabled)
         Assert.True(f.RadioButton_ALL.Checked)
 
-        答えながら(Sub() f.Button_NSF作成.PerformClick())
+        Assert.Equal({"保存するファイル名を入力して下さい。"}, 答えながら(Sub() f.Button_NSF作成.PerformClick(), 先 & "/"))
 
         Dim rom As Byte() = File.ReadAllBytes(Path.Combine(データ, "sample_split.gg"))
         Dim sgc As Byte() = File.ReadAllBytes(Path.Combine(先, "sample_split.sgc"))

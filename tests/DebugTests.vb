@@ -42,7 +42,7 @@ Public Class デバッグTests
         Dim roms = {NESファイル(作業, 1, 126976, "4FC2F673"), NESファイル(作業, 2, 118784, "0CC9FFEC"),
                     NESファイル(作業, 3, 131072, "8A96E00D"), NESファイル(作業, 4, 262144, "8B03F74D")}
         Dim 他 As String = NESファイル(作業, 5, 4096, "12345678")
-        Dim 他の後, 揃った後 As String() : Dim 有効 As Boolean
+        Dim 他の後 As String() = Nothing, 揃った後 As String() = Nothing, 有効 As Boolean
         Dim f As Form1 = 開く()
         Dim 題名 = 答えながら(Sub() f.がんばれゴエモンToolStripMenuItem.PerformClick(),
             New Action(Of Form)(

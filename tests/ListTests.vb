@@ -35,7 +35,7 @@ Public Class 一覧Tests
         File.WriteAllBytes(Path.Combine(元, "small.gg"), File.ReadAllBytes(Path.Combine(データ, "sample_single.gg")).Take(4095).ToArray())
         File.WriteAllText(Path.Combine(元, "readme.txt"), "x")
 
-        Dim ログ, 不一致, 重複 As List(Of String)
+        Dim ログ As List(Of String) = Nothing, 不一致 As List(Of String) = Nothing, 重複 As List(Of String) = Nothing
         Dim 写し As String = ""
         Dim f As Form1 = 開く()
         Dim 題名 = 答えながら(Sub() f.一括作成ToolStripMenuItem.PerformClick(),
