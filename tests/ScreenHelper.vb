@@ -1,5 +1,5 @@
 ''' <summary>
-''' テスト用の操作: ファイルのドロップ、モーダル画面への応答、作業フォルダ、サンプルROM。
+''' テスト用の操作: ファイルのドロップ、モーダル画面への応答、作業フォルダ、Form1 と保存設定の準備。
 ''' </summary>
 Friend Module 画面操作
 
@@ -20,8 +20,7 @@ Friend Module 画面操作
     ''' <summary>
     ''' 操作を実行し、その間に開いたモーダル画面に順に答えて、その題名を返す。答えはボタンの文字
     ''' ("OK"、"Yes" など)、保存ダイアログに入れるファイルのパス ("/" で終わるフォルダなら示された
-    ''' 名前をそのフォルダに)、または画面を受け取る処理。答えが
-    ''' 尽きた後の画面は閉じる。
+    ''' 名前をそのフォルダに)、または画面を受け取る処理。答えが尽きた後の画面は閉じる。
     ''' </summary>
     Friend Function 答えながら(ByVal 操作 As Action, ByVal ParamArray 答え() As Object) As List(Of String)
         Dim 題名 As New List(Of String)
@@ -62,7 +61,7 @@ Friend Module 画面操作
         End If
     End Sub
 
-    Friend Function 子孫(ByVal c As Control) As List(Of Control)
+    Private Function 子孫(ByVal c As Control) As List(Of Control)
         Dim 一覧 As New List(Of Control)
         For Each 子 As Control In c.Controls
             一覧.Add(子)
