@@ -1118,9 +1118,9 @@ Public Class Form1
     End Sub
 
     Sub 文字検索フォーカス移動(ByVal 検索文字 As String)
-        ' Find locates the first occurrence of the text anywhere in the box. -1 means none, and
-        ' nothing is selected. The cursor labels are refreshed either way.
-        Dim insPoint As Integer = RichTextBox_KSS_E.Find(検索文字)
+        ' Find locates the first occurrence of the text anywhere in the box. An empty text is not
+        ' searched. -1 means none, and nothing is selected. The cursor labels are refreshed either way.
+        Dim insPoint As Integer = If(検索文字 = "", -1, RichTextBox_KSS_E.Find(検索文字))
         If insPoint > -1 Then
             Me.RichTextBox_KSS_E.Select(insPoint, 検索文字.Length)
             Me.RichTextBox_KSS_E.Focus()

@@ -48,6 +48,17 @@ Public Class 編集Tests
     End Sub
 
     <Fact>
+    Public Sub 途中の空行は拒否して保存せず動き続ける()
+        Dim f As Form1 = 開く()
+        Dim sgc As String = 作成したSGC(f)
+        ドロップ(f, sgc)
+        f.RichTextBox_KSS_E.Text = "1" & vbLf & vbLf & "2"
+        Dim 題名 = 答えながら(Sub() f.Button_KSS_E_編集.PerformClick(), "OK")
+        Assert.Equal({"入力エラー"}, 題名)
+        Assert.Equal({sgc}, Directory.GetFiles(Path.GetDirectoryName(sgc)))
+    End Sub
+
+    <Fact>
     Public Sub SGG印のないSGCは拒否する()
         Dim f As Form1 = 開く()
         Dim 他 As String = Path.Combine(作業フォルダ(), "other.sgc")
