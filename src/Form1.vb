@@ -819,6 +819,9 @@ Public Class Form1
 
         End If
 
+        ' A character that a file name cannot hold, such as ":" or "?" in a title, becomes "_".
+        SAVEファイル名 = String.Join("_", SAVEファイル名.Split(IO.Path.GetInvalidFileNameChars()))
+
         ' The empty-title check below applies only to the fixed-folder branch. Here the dialog
         ' lets the user supply the name.
         If My.Settings.保存フォルダ選択 = True Then
@@ -831,9 +834,9 @@ Public Class Form1
             'ダイアログを表示する
             If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                 Dim FileToSave As String = SaveFileDialog1.FileName
-                Dim fs As New FileStream(FileToSave, FileMode.Create, FileAccess.Write)
-                fs.Write(SGC_CREATE_FILE, 0, SGC_CREATE_FILE.Length)
-                fs.Close()
+                Using fs As New FileStream(FileToSave, FileMode.Create, FileAccess.Write)
+                    fs.Write(SGC_CREATE_FILE, 0, SGC_CREATE_FILE.Length)
+                End Using
                 TextBox_コメント.Text = "SGCファイルを作成しました。"
                 TextBox_コメント.ForeColor = Color.Blue
             End If
@@ -847,9 +850,9 @@ Public Class Form1
             If IO.Directory.Exists(My.Settings.保存フォルダ名) Then
                 ' A file of the same name in the folder is overwritten.
                 Dim FileToSave As String = My.Settings.保存フォルダ名 & "\" & SAVEファイル名 & ".sgc"
-                Dim fs As New FileStream(FileToSave, FileMode.Create, FileAccess.Write)
-                fs.Write(SGC_CREATE_FILE, 0, SGC_CREATE_FILE.Length)
-                fs.Close()
+                Using fs As New FileStream(FileToSave, FileMode.Create, FileAccess.Write)
+                    fs.Write(SGC_CREATE_FILE, 0, SGC_CREATE_FILE.Length)
+                End Using
                 TextBox_コメント.Text = "SGCファイルを作成しました。"
                 TextBox_コメント.ForeColor = Color.Blue
             Else
@@ -1103,9 +1106,9 @@ Public Class Form1
         'ダイアログを表示する
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
             Dim FileToSave As String = SaveFileDialog1.FileName
-            Dim fs As New FileStream(FileToSave, FileMode.Create, FileAccess.Write)
-            fs.Write(SGC_EDIT_FILE, 0, SGC_EDIT_FILE.Length)
-            fs.Close()
+            Using fs As New FileStream(FileToSave, FileMode.Create, FileAccess.Write)
+                fs.Write(SGC_EDIT_FILE, 0, SGC_EDIT_FILE.Length)
+            End Using
 
 
             MsgBox("出力先：" + SaveFileDialog1.FileName + vbCrLf + _
@@ -1272,8 +1275,8 @@ Public Class Form1
 
     Private Sub TextBox_KeyPress(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RichTextBox_KSS_E.KeyPress
-        '数字キーとバックスペースキー以外はキャンセル
-        If (e.KeyChar < "0"c Or e.KeyChar > "9"c) And e.KeyChar <> vbBack Then
+        '数字キーとバックスペースキーとEnterキー以外はキャンセル
+        If (e.KeyChar < "0"c Or e.KeyChar > "9"c) And e.KeyChar <> vbBack And e.KeyChar <> vbCr Then
             e.Handled = True
         End If
     End Sub

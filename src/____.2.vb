@@ -173,7 +173,9 @@ Public Class 保存設定
         e.Graphics.DrawString(ComboBox_ファイル語尾_曲数.Items(e.Index).ToString, _
                               e.Font, b, _
                               e.Bounds, _
-                              StringFormat.GenericDefault)
+                              sf)
+        b.Dispose()
+        sf.Dispose()
         e.DrawFocusRectangle()
     End Sub
 

@@ -317,19 +317,24 @@ Public Class 一括作成
                         End If
                     End If
 
-                    ' A name already written this run, compared without its extension, marks the
-                    ' file as a duplicate. It is not written and goes to the duplicate tab.
+                    ' A character that a file name cannot hold, such as ":" or "?" in a title,
+                    ' becomes "_".
+                    SGCFILE_NAME = String.Join("_", SGCFILE_NAME.Split(IO.Path.GetInvalidFileNameChars()))
+
+                    ' A name already written this run, compared without its extension or letter
+                    ' case, marks the file as a duplicate. It is not written and goes to the
+                    ' duplicate tab.
                     Dim チェックNG数 As Integer = System.IO.Directory.GetFiles(FOL_DIR先, "*", IO.SearchOption.TopDirectoryOnly).Length
 
                     If チェックNG数 > 0 Then
-                        'サブディレクトリの処理も行う
-                        Dim 先全ファイルName() As String = System.IO.Directory.GetFiles(FOL_DIR先, "*", IO.SearchOption.AllDirectories)
+                        '書き込み先のフォルダのファイルだけを調べる
+                        Dim 先全ファイルName() As String = System.IO.Directory.GetFiles(FOL_DIR先, "*", IO.SearchOption.TopDirectoryOnly)
                         Dim p2str As String = ""
 
                         For k As Integer = 0 To (チェックNG数 - 1)
                             Dim name = System.IO.Path.GetFileNameWithoutExtension(先全ファイルName(k))
                             p2str = SGCFILE_NAME
-                            If name = p2str Then
+                            If String.Equals(name, p2str, StringComparison.OrdinalIgnoreCase) Then
                                 重複ファイル_一括 = True
                             End If
                         Next
@@ -340,9 +345,9 @@ Public Class 一括作成
 
                         ' FileMode.Create would replace a file of the same name, and the duplicate
                         ' check above is what keeps that from happening.
-                        Dim fstr As New System.IO.FileStream(SGCFILE_NAME_FNAME, IO.FileMode.Create, IO.FileAccess.Write)
-                        fstr.Write(SGC_CREATE_FILE_一括, 0, SGC_CREATE_FILE_一括.Length)
-                        fstr.Close()
+                        Using fstr As New System.IO.FileStream(SGCFILE_NAME_FNAME, IO.FileMode.Create, IO.FileAccess.Write)
+                            fstr.Write(SGC_CREATE_FILE_一括, 0, SGC_CREATE_FILE_一括.Length)
+                        End Using
 
                         If DB一致_一括 Then
                             SAKUSEI_OKカウント += 1
@@ -1002,7 +1007,9 @@ Public Class 一括作成
             sf.LineAlignment = Drawing.StringAlignment.Center
 
             ' 項目の文字を描く 
-            e.Graphics.DrawString(ComboBox_ファイル語尾_曲数.Items(e.Index).ToString(), e.Font, point, e.Bounds, Drawing.StringFormat.GenericDefault)
+            e.Graphics.DrawString(ComboBox_ファイル語尾_曲数.Items(e.Index).ToString(), e.Font, point, e.Bounds, sf)
+            point.Dispose()
+            sf.Dispose()
 
             ' フォーカス枠の描画 
             e.DrawFocusRectangle()

@@ -141,17 +141,24 @@ Public Class 対応タイトル
         End Sub
 
         ''' <summary>
-        ''' Columns are compared as text with culture rules, so numeric columns sort "10" before
-        ''' "9".
+        ''' Columns are compared as text with culture rules, except the count columns BGM, SE and
+        ''' ALL (2 to 4), which are compared as numbers so that 9 sorts before 10.
         ''' </summary>
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
             Dim returnVal As Integer
             If sort = 0 Then
-                returnVal = String.Compare(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
+                returnVal = 値比較(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
             Else
-                returnVal = -String.Compare(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
+                returnVal = -値比較(DirectCast(x, ListViewItem).SubItems(col).Text, DirectCast(y, ListViewItem).SubItems(col).Text)
             End If
             Return returnVal
+        End Function
+
+        Private Function 値比較(ByVal a As String, ByVal b As String) As Integer
+            If col >= 2 AndAlso col <= 4 Then
+                Return CInt(a).CompareTo(CInt(b))
+            End If
+            Return String.Compare(a, b)
         End Function
     End Class
 End Class

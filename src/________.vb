@@ -356,10 +356,10 @@ Public Class メドレーゴエモン
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             Dim fileName As String = SaveFileDialog1.FileName
-            Dim fs As New System.IO.FileStream(fileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            'バイト型配列からファイルを書き込む
-            fs.Write(NSF_ROM, 0, NSF_ROM.Length)
-            fs.Close()
+            Using fs As New System.IO.FileStream(fileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                'バイト型配列からファイルを書き込む
+                fs.Write(NSF_ROM, 0, NSF_ROM.Length)
+            End Using
 
             Label_コメント.Text = "NSFファイルを作成しました。"
 

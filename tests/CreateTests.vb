@@ -66,6 +66,18 @@ Public Class 作成Tests
     End Sub
 
     <Fact>
+    Public Sub ファイル名に使えない文字のタイトルは置き換えて固定フォルダに保存する()
+        Dim 先 As String = 作業フォルダ()
+        固定フォルダに保存(先)
+        My.Settings.ファイル名設定 = False
+        Dim f As Form1 = 開く()
+        ドロップ(f, Path.Combine(データ, "sample_single.gg"))
+        f.TextBox_タイトル.Text = "サンプル/音楽"
+        Assert.Empty(答えながら(Sub() f.Button_NSF作成.PerformClick()))
+        Assert.Equal({"サンプル_音楽.sgc"}, Directory.GetFiles(先).Select(Function(p) Path.GetFileName(p)))
+    End Sub
+
+    <Fact>
     Public Sub 表にないROMは赤い文字で作成できない()
         Dim 元 As String = 作業フォルダ()
         Dim 不明 As String = Path.Combine(元, "unknown.gg")

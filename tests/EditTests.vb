@@ -72,6 +72,18 @@ Public Class 編集Tests
     End Sub
 
     <Fact>
+    Public Sub 編集ボックスはEnterで次の行に進めて数字以外の文字は入らない()
+        Dim f As Form1 = 開く()
+        Dim 押す = Function(c As Char) As Boolean
+                      Dim e As New KeyPressEventArgs(c)
+                      GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.RichTextBox_KSS_E, New Object() {e})
+                      Return e.Handled
+                  End Function
+        Assert.False(押す(ChrW(13)))
+        Assert.True(押す("a"c))
+    End Sub
+
+    <Fact>
     Public Sub ヘルプで曲順編集方法が開く()
         Dim f As Form1 = 開く()
         f.TabControl1.SelectedIndex = 1

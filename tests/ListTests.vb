@@ -20,6 +20,11 @@ Public Class 一覧Tests
         クリック.Invoke(t.ListView_KSS, New Object() {New ColumnClickEventArgs(0)})
         クリック.Invoke(t.ListView_KSS, New Object() {New ColumnClickEventArgs(0)})
         Assert.Equal({"0002", "0001"}, 行(t.ListView_KSS))
+        ' ALL は 10 と 5: 数として並べる
+        クリック.Invoke(t.ListView_KSS, New Object() {New ColumnClickEventArgs(4)})
+        Assert.Equal({"0002", "0001"}, 行(t.ListView_KSS))
+        クリック.Invoke(t.ListView_KSS, New Object() {New ColumnClickEventArgs(4)})
+        Assert.Equal({"0001", "0002"}, 行(t.ListView_KSS))
     End Sub
 
     <Fact>
