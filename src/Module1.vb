@@ -355,39 +355,39 @@ Module Module1
     Public Sub パッチ実行(ByVal パッチ文字列 As String, ByVal C_FILE() As Byte)
 
 
-        Dim パッチ文字列_LENGTH As String = パッチ文字列.Length
-        Dim LENGTH判定 As Boolean = False
-        Dim LENGTH_S, AA_S, BB_S, CC_S As Integer
+        Dim パッチ文字列_LENGTH As Integer = パッチ文字列.Length
+        Dim 範囲指定 As Boolean = False
+        Dim ハイフン位置, カッコ位置, データ位置, 開始アドレス As Integer
         Dim DATA(0) As Byte
-        Dim DD_S As Integer
+        Dim 終了アドレス As Integer
         For i = 0 To パッチ文字列_LENGTH - 1
             ' This takes the first '-' anywhere in the string, so a '-' may appear only as the
             ' range separator.
             If パッチ文字列.Substring(i, 1) = "-" Then
-                LENGTH_S = i
-                LENGTH判定 = True
+                ハイフン位置 = i
+                範囲指定 = True
                 Exit For
             End If
         Next i
         For i = 0 To パッチ文字列_LENGTH - 1
             If パッチ文字列.Substring(i, 1) = "[" Then
-                AA_S = i
-                BB_S = i + 1
+                カッコ位置 = i
+                データ位置 = i + 1
                 Exit For
             End If
         Next i
         Dim SIZE As Integer
-        If LENGTH判定 = True Then
+        If 範囲指定 = True Then
 
-            CC_S = Convert.ToInt32(パッチ文字列.Substring(0, LENGTH_S), 16)
-            DD_S = Convert.ToInt32(パッチ文字列.Substring(LENGTH_S + 1, AA_S - LENGTH_S - 1), 16)
+            開始アドレス = Convert.ToInt32(パッチ文字列.Substring(0, ハイフン位置), 16)
+            終了アドレス = Convert.ToInt32(パッチ文字列.Substring(ハイフン位置 + 1, カッコ位置 - ハイフン位置 - 1), 16)
             ' The range is inclusive, so 1A0-1A2 gives SIZE 3. With END = START - 1, SIZE is 0 and
             ' nothing is written.
-            SIZE = DD_S - CC_S + 1
+            SIZE = 終了アドレス - 開始アドレス + 1
         Else
 
-            CC_S = Convert.ToInt32(パッチ文字列.Substring(0, AA_S), 16)
-            DD_S = CC_S
+            開始アドレス = Convert.ToInt32(パッチ文字列.Substring(0, カッコ位置), 16)
+            終了アドレス = 開始アドレス
             SIZE = 1
         End If
         ReDim DATA(SIZE - 1)
@@ -396,12 +396,12 @@ Module Module1
             ' Each byte is two hex digits followed by one separator character, hence the step of
             ' 3; the separator itself is never checked. Fewer bytes than SIZE make Substring
             ' throw.
-            DATA(j) = Convert.ToInt32(パッチ文字列.Substring(BB_S, 2), 16)
-            BB_S = BB_S + 3
+            DATA(j) = Convert.ToInt32(パッチ文字列.Substring(データ位置, 2), 16)
+            データ位置 = データ位置 + 3
         Next j
         Dim 変数i As Integer = 0
 
-        For dd = CC_S To DD_S
+        For dd = 開始アドレス To 終了アドレス
             C_FILE(dd) = DATA(変数i)
             変数i = 変数i + 1
         Next dd
@@ -413,11 +413,7 @@ Module Module1
     ''' </summary>
     Public Function ST2_INT1(ByVal 文字列 As String, 抜き取り1 As Integer, 抜き取り2 As Integer) As Integer
 
-        Dim KEKKA As Integer
-
-        KEKKA = Convert.ToInt32(文字列.Substring(抜き取り1, 抜き取り2), 16)
-
-        Return KEKKA
+        Return Convert.ToInt32(文字列.Substring(抜き取り1, 抜き取り2), 16)
 
     End Function
 
