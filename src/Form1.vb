@@ -85,9 +85,6 @@ Public Class Form1
             End
         End If
 
-        'デスクトップサイズを求める
-        Dim dct As Rectangle = Screen.PrimaryScreen.WorkingArea
-
         '各タブの大きさ設定
         Me.Size = New Size(402, 290)
 
@@ -95,9 +92,6 @@ Public Class Form1
 
 
     Private Sub TAB(sender As Object, e As EventArgs) Handles TabControl1.Selected
-        'デスクトップサイズを求める
-        Dim dct As Rectangle = Screen.PrimaryScreen.WorkingArea
-
         ' Tab 0 uses the short window; any other tab uses the tall one.
         If Me.TabControl1.SelectedIndex = 0 Then
             '作成タブの場合
@@ -311,15 +305,15 @@ Public Class Form1
             lineItems = temp.Split(vbTab)
 
             Dim id As String = lineItems(0)
-            Dim an As String = lineItems(1)
-            Dim name1 As String = lineItems(2)
-            Dim name2 As String = lineItems(3)
-            Dim name3 As String = lineItems(4)
+            Dim supported As String = lineItems(1)
+            Dim crc1 As String = lineItems(2)
+            Dim crc2 As String = lineItems(3)
+            Dim crc3 As String = lineItems(4)
             Dim title_jp As String = lineItems(5)
             Dim title_en As String = lineItems(6)
-            Dim disc As String = lineItems(7)
-            Dim desc As String = lineItems(8)
-            Dim artist As String = lineItems(9)
+            Dim maker As String = lineItems(7)
+            Dim release_date As String = lineItems(8)
+            Dim product_no As String = lineItems(9)
             Dim pcm As String = lineItems(10)
             Dim part_no As String = lineItems(11)
             Dim all_num As String = lineItems(12)
@@ -351,11 +345,11 @@ Public Class Form1
 
 
             '製作者が書いたバージョンの時
-            If an = "〇" Then
+            If supported = "〇" Then
 
-                ' A ROM matches when its CRC equals any of the three name columns. Only rows
+                ' A ROM matches when its CRC equals any of the three CRC columns. Only rows
                 ' marked 〇 are considered, and the first match wins.
-                If name1 = CRC Or name2 = CRC Or name3 = CRC Then
+                If crc1 = CRC Or crc2 = CRC Or crc3 = CRC Then
 
                     ' An empty part_no marks a title held in a single row.
                     If part_no = "" Then
@@ -393,20 +387,20 @@ Public Class Form1
 
                         TextBox_タイトル.Text = title_jp
                         TextBox_アーティスト.Text = "<?>"
-                        Dim sssss As String = desc
-                        ' Settings 1 and 3 keep only the first four characters of desc, so those
-                        ' rows need at least four characters. Any value other than 0–3 leaves desc
-                        ' as it is.
+                        Dim copyright As String = release_date
+                        ' Settings 1 and 3 keep only the first four characters of release_date, so
+                        ' those rows need at least four characters. Any value other than 0–3 leaves
+                        ' release_date as it is.
                         If My.Settings.コピーライト = 0 Then
-                            sssss = desc
+                            copyright = release_date
                         ElseIf My.Settings.コピーライト = 1 Then
-                            sssss = desc.Substring(0, 4)
+                            copyright = release_date.Substring(0, 4)
                         ElseIf My.Settings.コピーライト = 2 Then
-                            sssss = "(C) " + desc
+                            copyright = "(C) " + release_date
                         ElseIf My.Settings.コピーライト = 3 Then
-                            sssss = "(C) " + desc.Substring(0, 4)
+                            copyright = "(C) " + release_date.Substring(0, 4)
                         End If
-                        TextBox_コピーライト.Text = sssss + " " + disc
+                        TextBox_コピーライト.Text = copyright + " " + maker
                         ' Counts are hex in the table, for example "1A" gives 26.
                         DB_ALL曲数_INT = Convert.ToInt32(all_num, 16)
                         DB_BGM曲数_INT = Convert.ToInt32(bgm_num, 16)
@@ -510,17 +504,17 @@ Public Class Form1
 
                         TextBox_タイトル.Text = title_jp
                         TextBox_アーティスト.Text = "<?>"
-                        Dim sssss As String = desc
+                        Dim copyright As String = release_date
                         If My.Settings.コピーライト = 0 Then
-                            sssss = desc
+                            copyright = release_date
                         ElseIf My.Settings.コピーライト = 1 Then
-                            sssss = desc.Substring(0, 4)
+                            copyright = release_date.Substring(0, 4)
                         ElseIf My.Settings.コピーライト = 2 Then
-                            sssss = "(C) " + desc
+                            copyright = "(C) " + release_date
                         ElseIf My.Settings.コピーライト = 3 Then
-                            sssss = "(C) " + desc.Substring(0, 4)
+                            copyright = "(C) " + release_date.Substring(0, 4)
                         End If
-                        TextBox_コピーライト.Text = sssss + " " + disc
+                        TextBox_コピーライト.Text = copyright + " " + maker
                         DB_ALL曲数_INT = Convert.ToInt32(all_num, 16)
                         DB_BGM曲数_INT = Convert.ToInt32(bgm_num, 16)
                         DB_SE曲数_INT = Convert.ToInt32(se_num, 16)
@@ -628,15 +622,15 @@ Public Class Form1
 
                             lineItems = temp.Split(vbTab)
                             id = lineItems(0)
-                            an = lineItems(1)
-                            name1 = lineItems(2)
-                            name2 = lineItems(3)
-                            name3 = lineItems(4)
+                            supported = lineItems(1)
+                            crc1 = lineItems(2)
+                            crc2 = lineItems(3)
+                            crc3 = lineItems(4)
                             title_jp = lineItems(5)
                             title_en = lineItems(6)
-                            disc = lineItems(7)
-                            desc = lineItems(8)
-                            artist = lineItems(9)
+                            maker = lineItems(7)
+                            release_date = lineItems(8)
+                            product_no = lineItems(9)
                             pcm = lineItems(10)
                             part_no = lineItems(11)
                             all_num = lineItems(12)
@@ -724,7 +718,7 @@ Public Class Form1
     Private Sub Button_クリア_Click(sender As Object, e As EventArgs) Handles Button_KSS_E_クリア.Click
         ' Resets only the edit box and its labels; the loaded file and the current list stay.
         RichTextBox_KSS_E.Clear()
-        Label_KSS_E_TRACK数.Text = CStr(0)
+        Label_KSS_E_TRACK数.Text = "0"
         Label_KSS_E_トラック表示.Text = "トラック : -"
         Label_SONG_NO表示.Text = "S-No : -"
     End Sub
@@ -971,26 +965,20 @@ Public Class Form1
 
     Private Sub TextBox_タイトル_TextChanged(sender As Object, e As EventArgs) Handles TextBox_タイトル.TextChanged
         Dim intLen As Integer
-        Dim strd As String
         ' Shows the Shift_JIS byte count, the unit the 31-byte header fields are cut by. A
         ' full-width character counts 2, so "ゲーム" shows [6].
         intLen = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(TextBox_タイトル.Text)
-        strd = intLen.ToString()
-        Label_タイトル文字数.Text = ("[" & CType(strd, Single) & "]")
+        Label_タイトル文字数.Text = "[" & intLen & "]"
     End Sub
     Private Sub TextBox_アーティスト_TextChanged(sender As Object, e As EventArgs) Handles TextBox_アーティスト.TextChanged
         Dim intLen As Integer
-        Dim strd As String
         intLen = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(TextBox_アーティスト.Text)
-        strd = intLen.ToString()
-        Label_アーティスト文字数.Text = ("[" & CType(strd, Single) & "]")
+        Label_アーティスト文字数.Text = "[" & intLen & "]"
     End Sub
     Private Sub TextBox_コピーライト_TextChanged(sender As Object, e As EventArgs) Handles TextBox_コピーライト.TextChanged
         Dim intLen As Integer
-        Dim strd As String
         intLen = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(TextBox_コピーライト.Text)
-        strd = intLen.ToString()
-        Label_コピーライト文字数.Text = ("[" & CType(strd, Single) & "]")
+        Label_コピーライト文字数.Text = "[" & intLen & "]"
     End Sub
 
     ''' <summary>
@@ -1159,18 +1147,18 @@ Public Class Form1
     End Sub
 
     Private Sub RichTextBox_EDIT_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox_KSS_E.TextChanged
-        Dim トラック数, コンマ数 As Integer
+        Dim トラック数, 行数 As Integer
 
-        コンマ数 = RichTextBox_KSS_E.Lines.Length
+        行数 = RichTextBox_KSS_E.Lines.Length
 
-        If コンマ数 = 0 Then
+        If 行数 = 0 Then
         Else
             Dim line_trim As Integer = 0
             ' Counts lines but not a final empty one, so "3", "1" and a trailing newline give 2.
             ' Empty lines in the middle still count.
-            For i = 0 To コンマ数 - 1
+            For i = 0 To 行数 - 1
                 If RichTextBox_KSS_E.Lines(i).Length = 0 Then
-                    If i = コンマ数 - 1 Then
+                    If i = 行数 - 1 Then
                         '途中に空白行があると最後の方にある数字を取りこぼしてしまうので'
                         'if文をつけて対応'
                         Exit For
@@ -1237,7 +1225,7 @@ Public Class Form1
                 st_NO = RichTextBox_KSS_E.Lines(track - 1)
             End If
 
-            Label_KSS_E_トラック表示.Text = "トラック : " & CType(track, String)
+            Label_KSS_E_トラック表示.Text = "トラック : " & track
             Label_SONG_NO表示.Text = "S-No : " & st_NO
         End If
     End Sub
