@@ -38,7 +38,7 @@ Public Class 一括作成
 
     End Sub
 
-    '1-1:フォルダ元参照
+    'フォルダ元参照
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_参照元.Click
         Dim fd As New FolderBrowserDialog
 
@@ -64,7 +64,7 @@ Public Class 一括作成
 
     End Sub
 
-    '1-2:フォルダ元ドラッグアンドドロップ
+    'フォルダ元ドラッグアンドドロップ
     Private Sub フォルダ元_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles TextBox_フォルダ元.DragDrop
         ' Only the first dropped path is used, and a dropped file supplies its folder.
         Dim filename As String = e.Data.GetData(DataFormats.FileDrop)(0)
@@ -85,7 +85,7 @@ Public Class 一括作成
         End If
     End Sub
 
-    '2-1:フォルダ先参照
+    'フォルダ先参照
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button_参照先.Click
         Dim fd As New FolderBrowserDialog
 
@@ -110,7 +110,7 @@ Public Class 一括作成
 
     End Sub
 
-    '2-2:フォルダ先ドラッグアンドドロップ
+    'フォルダ先ドラッグアンドドロップ
     Private Sub フォルダ先_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles TextBox_フォルダ先.DragDrop
         Dim filename As String = e.Data.GetData(DataFormats.FileDrop)(0)
 
@@ -136,14 +136,14 @@ Public Class 一括作成
         Dim fstr As New System.IO.FileStream(f, IO.FileMode.Open, IO.FileAccess.Read)
         ' The whole file is held in memory. An empty file gives a zero-length array, which the
         ' 4096-byte check then rejects.
-        ReDim ROMFILE_一括(0 To (fstr.Length - 1))
+        ReDim ROMFILE_一括(fstr.Length - 1)
         Dim br As New System.IO.BinaryReader(fstr)
         br.Read(ROMFILE_一括, 0, ROMFILE_一括.Length)
         br.Close()
         fstr.Close()
     End Sub
 
-    '3-4:一括作成ボタン
+    '一括作成ボタン
     Private Sub Button_一括作成_Click(sender As Object, e As EventArgs) Handles Button_一括作成.Click
 
         If TextBox_フォルダ元.Text = "" Then
@@ -158,35 +158,35 @@ Public Class 一括作成
         FOL_DIR元 = TextBox_フォルダ元.Text
         FOL_DIR先 = TextBox_フォルダ先.Text
 
-        If System.IO.Directory.Exists((FOL_DIR元)) = False Then
+        If System.IO.Directory.Exists(FOL_DIR元) = False Then
             MsgBox("「作成元フォルダ」が存在しません。", MsgBoxStyle.Exclamation, "作成元フォルダエラー2")
             Exit Sub
         End If
-        If System.IO.Directory.Exists((FOL_DIR先)) = False Then
+        If System.IO.Directory.Exists(FOL_DIR先) = False Then
             MsgBox("「作成先フォルダ」が存在しません。", MsgBoxStyle.Exclamation, "作成先フォルダエラー2")
             Exit Sub
         End If
 
         ' Only files directly in the destination count, so subfolders may exist. Because it starts
         ' empty, every name clash found later comes from this run.
-        If System.IO.Directory.GetFiles((FOL_DIR先)).Length > 0 Then
-            MsgBox("「作成先フォルダ」にファイルが存在します。" & Chr(13) & Chr(10) & "「作成先フォルダ」のファイルを移動または削除するか「空のフォルダ」を指定してください", MsgBoxStyle.Exclamation, "作成先フォルダエラー3")
+        If System.IO.Directory.GetFiles(FOL_DIR先).Length > 0 Then
+            MsgBox("「作成先フォルダ」にファイルが存在します。" & vbCrLf & "「作成先フォルダ」のファイルを移動または削除するか「空のフォルダ」を指定してください", MsgBoxStyle.Exclamation, "作成先フォルダエラー3")
             Exit Sub
         End If
 
         'サブディレクトリの処理も行う
         ALL_DIR_FNAME = System.IO.Directory.GetFiles(
-        (FOL_DIR元), "*", IO.SearchOption.AllDirectories)
+        FOL_DIR元, "*", IO.SearchOption.AllDirectories)
         '全ファイル取得
         ALL_FILE_COUNT = System.IO.Directory.GetFiles(
-        (FOL_DIR元), "*", IO.SearchOption.AllDirectories).Length
+        FOL_DIR元, "*", IO.SearchOption.AllDirectories).Length
         ' This count only appears in the log; the loop walks ALL_DIR_FNAME and filters by
         ' extension itself.
         ROM_FILE_COUNT = System.IO.Directory.GetFiles(
-        (FOL_DIR元), "*.gg", IO.SearchOption.AllDirectories).Length
+        FOL_DIR元, "*.gg", IO.SearchOption.AllDirectories).Length
 
-        Dim NG_LIST_作成(0 To 0) As String
-        Dim NG_LIST_重複(0 To 0) As String
+        Dim NG_LIST_作成(0) As String
+        Dim NG_LIST_重複(0) As String
         プログレスバー設定1(0, ALL_FILE_COUNT)
 
         Dim SAKUSEI_OKカウント, NG_CHECK_不一致カウント, NG_CHECK_重複カウント As Integer
@@ -212,7 +212,7 @@ Public Class 一括作成
 
         ' The 一括 fields are shared with the helper methods, so the three flags are reset for every
         ' file.
-        For i As Integer = 0 To (ALL_FILE_COUNT - 1)
+        For i As Integer = 0 To ALL_FILE_COUNT - 1
             'GGファイルだけ変換処理をする
             Dim NOTGG作成レベル As Boolean = False
             DB一致_一括 = False
@@ -226,9 +226,9 @@ Public Class 一括作成
             ' without a progress step.
             If 拡張子 = ".GG" OrElse 拡張子 = ".gg" Then
 
-                ROM読込((ALL_DIR_FNAME(i)))
+                ROM読込(ALL_DIR_FNAME(i))
                 ' Files under 4096 bytes are not looked up and go straight to the mismatch list.
-                If ROMFILE_一括.Length < (4096) Then
+                If ROMFILE_一括.Length < 4096 Then
                     NOTGG作成レベル = True
                     作成NG_一括 = True
                 End If
@@ -243,15 +243,15 @@ Public Class 一括作成
                 If DB一致_一括 Then
                     ' The output size comes from the database row. Commands copy from the ROM into
                     ' it, then patches apply, then the header is written last.
-                    ReDim SGC_CREATE_FILE_一括(0 To (SGC_SIZE_INT_一括(0) - 1))
+                    ReDim SGC_CREATE_FILE_一括(SGC_SIZE_INT_一括(0) - 1)
 
-                    For k As Integer = 0 To (COM_一括.Length - 1)
+                    For k As Integer = 0 To COM_一括.Length - 1
                         コマンド実行(COM_一括(k), SGC_CREATE_FILE_一括, ROMFILE_一括)
                     Next
                     Dim PACH_LEN As Integer = PACH_一括.Length
                     ' A single empty slot means the row had no patch.
                     If Not PACH_一括(0) = "" Then
-                        For n As Integer = 0 To (PACH_LEN - 1)
+                        For n As Integer = 0 To PACH_LEN - 1
                             パッチ実行(PACH_一括(n), SGC_CREATE_FILE_一括)
                         Next
                     End If
@@ -329,12 +329,10 @@ Public Class 一括作成
                     If チェックNG数 > 0 Then
                         '書き込み先のフォルダのファイルだけを調べる
                         Dim 先全ファイルName() As String = System.IO.Directory.GetFiles(FOL_DIR先, "*", IO.SearchOption.TopDirectoryOnly)
-                        Dim p2str As String = ""
 
-                        For k As Integer = 0 To (チェックNG数 - 1)
+                        For k As Integer = 0 To チェックNG数 - 1
                             Dim name = System.IO.Path.GetFileNameWithoutExtension(先全ファイルName(k))
-                            p2str = SGCFILE_NAME
-                            If String.Equals(name, p2str, StringComparison.OrdinalIgnoreCase) Then
+                            If String.Equals(name, SGCFILE_NAME, StringComparison.OrdinalIgnoreCase) Then
                                 重複ファイル_一括 = True
                             End If
                         Next
@@ -355,7 +353,7 @@ Public Class 一括作成
 
                     ElseIf DB一致_一括 Then
                         NG_CHECK_重複カウント += 1
-                        ReDim Preserve NG_LIST_重複(0 To NG_CHECK_重複カウント - 1)
+                        ReDim Preserve NG_LIST_重複(NG_CHECK_重複カウント - 1)
                         NG_LIST_重複(NG_CHECK_重複カウント - 1) = "\" & ROMファイル有種 & "\" & ROMファイル名
                     End If
 
@@ -363,7 +361,7 @@ Public Class 一括作成
                 ' Both short files and database misses are counted here.
                 If 作成NG_一括 Then
                     NG_CHECK_不一致カウント += 1
-                    ReDim Preserve NG_LIST_作成(0 To NG_CHECK_不一致カウント - 1)
+                    ReDim Preserve NG_LIST_作成(NG_CHECK_不一致カウント - 1)
                     NG_LIST_作成(NG_CHECK_不一致カウント - 1) = "\" & ROMファイル有種 & "\" & ROMファイル名
                 End If
                 プログレスバー設定2(1)
@@ -372,7 +370,7 @@ Public Class 一括作成
         Next
         プログレスバー設定3()
         Dim MSGCNT As Integer
-        Dim MSGITEM As New ListViewItem
+        Dim MSGITEM As ListViewItem
         ' Removes the "作成中・・・" line, which must still be the last log entry.
         MSGCNT = ListView_ログ.Items.Count - 1
         MSGITEM = ListView_ログ.Items.Item(MSGCNT)
@@ -387,7 +385,7 @@ Public Class 一括作成
         If NG_CHECK_不一致カウント = 0 Then
             LIST_MSG(ListView_DB不一致, "データベース不一致ファイルはありません")
         Else
-            For q As Integer = 0 To (NG_CHECK_不一致カウント - 1)
+            For q As Integer = 0 To NG_CHECK_不一致カウント - 1
                 LIST_MSG(ListView_DB不一致, NG_LIST_作成(q))
             Next
         End If
@@ -397,7 +395,7 @@ Public Class 一括作成
         If NG_CHECK_重複カウント = 0 Then
             LIST_MSG(ListView_重複, "重複ファイルはありません")
         Else
-            For q As Integer = 0 To (NG_CHECK_重複カウント - 1)
+            For q As Integer = 0 To NG_CHECK_重複カウント - 1
                 LIST_MSG(ListView_重複, NG_LIST_重複(q))
             Next
         End If
@@ -407,7 +405,7 @@ Public Class 一括作成
 
     End Sub
 
-    '4-4:SGCヘッダー作成（一括作成）
+    'SGCヘッダー作成（一括作成）
     Private Sub SGCヘッダ作成_一括()
 
         ' Fills the header from the last matched row. The caller runs this after the commands and
@@ -435,43 +433,43 @@ Public Class 一括作成
             End If
         End If
 
-        SGC_CREATE_FILE_一括(4) = CByte(ST2_INT1(VER_04_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(5) = CByte(ST2_INT1(PAL_05_STR_一括(COUNT), 0, 2))
+        SGC_CREATE_FILE_一括(4) = ST2_INT1(VER_04_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(5) = ST2_INT1(PAL_05_STR_一括(COUNT), 0, 2)
         ' In two-byte fields, offset 2 of the column text is read for the lower address and offset
         ' 0 for the higher, so the last digit pair goes first.
-        SGC_CREATE_FILE_一括(8) = CByte(ST2_INT1(LOAD_0809_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(9) = CByte(ST2_INT1(LOAD_0809_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(10) = CByte(ST2_INT1(INIT_0A0B_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(11) = CByte(ST2_INT1(INIT_0A0B_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(12) = CByte(ST2_INT1(PLAY_0C0D_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(13) = CByte(ST2_INT1(PLAY_0C0D_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(14) = CByte(ST2_INT1(STACK_0E0F_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(15) = CByte(ST2_INT1(STACK_0E0F_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(16) = CByte(ST2_INT1(RST00_1011_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(17) = CByte(ST2_INT1(RST00_1011_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(18) = CByte(ST2_INT1(RST08_1213_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(19) = CByte(ST2_INT1(RST08_1213_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(20) = CByte(ST2_INT1(RST10_1415_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(21) = CByte(ST2_INT1(RST10_1415_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(22) = CByte(ST2_INT1(RST18_1617_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(23) = CByte(ST2_INT1(RST18_1617_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(24) = CByte(ST2_INT1(RST20_1819_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(25) = CByte(ST2_INT1(RST20_1819_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(26) = CByte(ST2_INT1(RST28_1A1B_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(27) = CByte(ST2_INT1(RST28_1A1B_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(28) = CByte(ST2_INT1(RST30_1C1D_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(29) = CByte(ST2_INT1(RST30_1C1D_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(30) = CByte(ST2_INT1(RST38_1E1F_STR_一括(COUNT), 2, 2))
-        SGC_CREATE_FILE_一括(31) = CByte(ST2_INT1(RST38_1E1F_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(32) = CByte(ST2_INT1(BANK_FC_20_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(33) = CByte(ST2_INT1(BANK_FD_21_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(34) = CByte(ST2_INT1(BANK_FE_22_STR_一括(COUNT), 0, 2))
-        SGC_CREATE_FILE_一括(35) = CByte(ST2_INT1(BANK_FF_23_STR_一括(COUNT), 0, 2))
+        SGC_CREATE_FILE_一括(8) = ST2_INT1(LOAD_0809_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(9) = ST2_INT1(LOAD_0809_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(10) = ST2_INT1(INIT_0A0B_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(11) = ST2_INT1(INIT_0A0B_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(12) = ST2_INT1(PLAY_0C0D_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(13) = ST2_INT1(PLAY_0C0D_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(14) = ST2_INT1(STACK_0E0F_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(15) = ST2_INT1(STACK_0E0F_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(16) = ST2_INT1(RST00_1011_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(17) = ST2_INT1(RST00_1011_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(18) = ST2_INT1(RST08_1213_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(19) = ST2_INT1(RST08_1213_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(20) = ST2_INT1(RST10_1415_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(21) = ST2_INT1(RST10_1415_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(22) = ST2_INT1(RST18_1617_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(23) = ST2_INT1(RST18_1617_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(24) = ST2_INT1(RST20_1819_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(25) = ST2_INT1(RST20_1819_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(26) = ST2_INT1(RST28_1A1B_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(27) = ST2_INT1(RST28_1A1B_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(28) = ST2_INT1(RST30_1C1D_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(29) = ST2_INT1(RST30_1C1D_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(30) = ST2_INT1(RST38_1E1F_STR_一括(COUNT), 2, 2)
+        SGC_CREATE_FILE_一括(31) = ST2_INT1(RST38_1E1F_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(32) = ST2_INT1(BANK_FC_20_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(33) = ST2_INT1(BANK_FD_21_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(34) = ST2_INT1(BANK_FE_22_STR_一括(COUNT), 0, 2)
+        SGC_CREATE_FILE_一括(35) = ST2_INT1(BANK_FF_23_STR_一括(COUNT), 0, 2)
 
         'サンプル数フラグ
         SGC_CREATE_FILE_一括(37) = 総曲数_一括
         'タイプ
-        SGC_CREATE_FILE_一括(40) = CByte(ST2_INT1(TYPE_28_STR_一括(COUNT), 0, 2))
+        SGC_CREATE_FILE_一括(40) = ST2_INT1(TYPE_28_STR_一括(COUNT), 0, 2)
 
         '次ヘッダ参照アドレス
         SGC_CREATE_FILE_一括(160) = &H53
@@ -480,10 +478,9 @@ Public Class 一括作成
 
         ' Written big-endian in three bytes: 0x012345 gives 01, 23, 45 at 0xA3–0xA5, and any bits
         ' above 24 are dropped.
-        Dim WORK4 As Integer = SOUND_ADDR_INT_一括(COUNT)
-        SGC_CREATE_FILE_一括(163) = (WORK4 >> &H10) And &HFF
-        SGC_CREATE_FILE_一括(164) = (WORK4 >> &H8) And &HFF
-        SGC_CREATE_FILE_一括(165) = (WORK4) And &HFF
+        SGC_CREATE_FILE_一括(163) = (SOUND_ADDR_INT_一括(COUNT) >> 16) And &HFF
+        SGC_CREATE_FILE_一括(164) = (SOUND_ADDR_INT_一括(COUNT) >> 8) And &HFF
+        SGC_CREATE_FILE_一括(165) = SOUND_ADDR_INT_一括(COUNT) And &HFF
 
         ' 0xA6 keeps the database total, while 0xA7 (like offset 37) takes the selected count.
         ' Both convert implicitly to Byte, so a count above 255 throws an overflow.
@@ -491,18 +488,16 @@ Public Class 一括作成
         SGC_CREATE_FILE_一括(167) = 総曲数_一括
 
         'タイトル（サンプル名）
-        Dim DB_TITLE_STR As String
         Dim byt2 As Byte()
-        DB_TITLE_STR = DB_TITLE_STR_一括
         ' Code page 932 is Shift-JIS.
-        byt2 = System.Text.Encoding.GetEncoding(932).GetBytes(DB_TITLE_STR)
+        byt2 = System.Text.Encoding.GetEncoding(932).GetBytes(DB_TITLE_STR_一括)
 
         ' Cut or zero-padded to 31 bytes so the text fills 0x40–0x5E exactly; longer titles lose
         ' their tail.
-        ReDim Preserve byt2(0 To (31 - 1))
+        ReDim Preserve byt2(30)
 
         'タイトル書き込み
-        For i As Integer = 0 To (byt2.Length - 1)
+        For i As Integer = 0 To byt2.Length - 1
             SGC_CREATE_FILE_一括(&H40 + i) = byt2(i)
         Next
         ' The 32nd byte of each text field is set to 0x20 rather than left zero.
@@ -511,12 +506,11 @@ Public Class 一括作成
 
         Dim byt3 As Byte()
         ' Every file gets this fixed artist text, as Label6 on the form shows.
-        Dim DC4_STR As String = "<?>"
-        byt3 = System.Text.Encoding.GetEncoding(932).GetBytes(DC4_STR)
+        byt3 = System.Text.Encoding.GetEncoding(932).GetBytes("<?>")
 
-        ReDim Preserve byt3(0 To (31 - 1))
+        ReDim Preserve byt3(30)
 
-        For i As Integer = 0 To (byt3.Length - 1)
+        For i As Integer = 0 To byt3.Length - 1
             SGC_CREATE_FILE_一括(&H60 + i) = byt3(i)
         Next
         SGC_CREATE_FILE_一括(&H7F) = &H20
@@ -524,14 +518,11 @@ Public Class 一括作成
 
         Dim byt4 As Byte()
 
+        byt4 = System.Text.Encoding.GetEncoding(932).GetBytes(DB_COPYW_STR_一括)
 
-        Dim DC5_STR As String = DB_COPYW_STR_一括
+        ReDim Preserve byt4(30)
 
-        byt4 = System.Text.Encoding.GetEncoding(932).GetBytes(DC5_STR)
-
-        ReDim Preserve byt4(0 To (31 - 1))
-
-        For i As Integer = 0 To (byt4.Length - 1)
+        For i As Integer = 0 To byt4.Length - 1
             SGC_CREATE_FILE_一括(&H80 + i) = byt4(i)
         Next
         SGC_CREATE_FILE_一括(&H9F) = &H20
@@ -638,7 +629,7 @@ Public Class 一括作成
                     DB_TITLE_STR_一括 = char_DB_TITLE
 
                     Dim COPY_W As String = char_COPY_W1
-                    '7-3 (C)追加 コピーライト項目の追加に対応
+                    '(C)追加 コピーライト項目の追加に対応
                     If RadioButton_コピーライト_1.Checked Then
                         COPY_W = char_COPY_W1
                     ElseIf RadioButton_コピーライト_2.Checked Then
@@ -667,7 +658,7 @@ Public Class 一括作成
                     If Not char_PACH = "" Then
                         ' PACH_COUNT stays 0 on this path, so a single-row entry holds at most
                         ' this one patch.
-                        ReDim Preserve PACH_一括(0 To PACH_COUNT)
+                        ReDim Preserve PACH_一括(PACH_COUNT)
                         PACH_一括(PACH_COUNT) = char_PACH
                     End If
 
@@ -678,7 +669,7 @@ Public Class 一括作成
                     ' space on both sides, and each command keeps its leading letter. Example: "C
                     ' 12 34 X 56" gives "C 12 34" and "X 56". An area shorter than three
                     ' characters gives no command.
-                    For o As Integer = 0 To (LEN - 3)
+                    For o As Integer = 0 To LEN - 3
                         If char_Z_TOKU.Substring(o, 3) = " C " OrElse
                             char_Z_TOKU.Substring(o, 3) = "　C　" OrElse
                             char_Z_TOKU.Substring(o, 3) = "　C " OrElse
@@ -688,7 +679,7 @@ Public Class 一括作成
                             char_Z_TOKU.Substring(o, 3) = "　X " OrElse
                             char_Z_TOKU.Substring(o, 3) = " X　" Then
 
-                            ReDim Preserve COM_一括(0 To (COMMAND_COUNT))
+                            ReDim Preserve COM_一括(COMMAND_COUNT)
                             COM_一括(COMMAND_COUNT) = Trim(char_Z_TOKU.Substring(MARK_LEN_CNT1, o - MARK_LEN_CNT1 + 1))
                             COMMAND_COUNT = COMMAND_COUNT + 1
                             MARK_LEN_CNT1 = o + 1
@@ -696,7 +687,7 @@ Public Class 一括作成
                         ' At the last three-character window, the rest of the text up to the end
                         ' becomes the final command.
                         If LEN - 3 = o Then
-                            ReDim Preserve COM_一括(0 To (COMMAND_COUNT))
+                            ReDim Preserve COM_一括(COMMAND_COUNT)
                             COM_一括(COMMAND_COUNT) = Trim(char_Z_TOKU.Substring(MARK_LEN_CNT1, o - MARK_LEN_CNT1 + 3))
                         End If
                     Next
@@ -783,7 +774,7 @@ Public Class 一括作成
                             'コマンドコマンドエリアがない時は読まない
                         Else
 
-                            For o As Integer = 0 To (LEN - 3)
+                            For o As Integer = 0 To LEN - 3
                                 If char_Z_TOKU.Substring(o, 3) = " C " OrElse
                                     char_Z_TOKU.Substring(o, 3) = "　C　" OrElse
                                     char_Z_TOKU.Substring(o, 3) = "　C " OrElse
@@ -793,13 +784,13 @@ Public Class 一括作成
                                     char_Z_TOKU.Substring(o, 3) = "　X " OrElse
                                     char_Z_TOKU.Substring(o, 3) = " X　" Then
 
-                                    ReDim Preserve COM_一括(0 To (COMMAND_COUNT))
+                                    ReDim Preserve COM_一括(COMMAND_COUNT)
                                     COM_一括(COMMAND_COUNT) = Trim(char_Z_TOKU.Substring(MARK_LEN_CNT1, o - MARK_LEN_CNT1 + 1))
                                     COMMAND_COUNT = COMMAND_COUNT + 1
                                     MARK_LEN_CNT1 = o + 1
                                 End If
                                 If LEN - 3 = o Then
-                                    ReDim Preserve COM_一括(0 To (COMMAND_COUNT))
+                                    ReDim Preserve COM_一括(COMMAND_COUNT)
                                     COM_一括(COMMAND_COUNT) = Trim(char_Z_TOKU.Substring(MARK_LEN_CNT1, o - MARK_LEN_CNT1 + 3))
                                     ' The count also advances after the final piece, so the next
                                     ' chained row appends after it instead of overwriting it.
@@ -811,7 +802,7 @@ Public Class 一括作成
 
 
                         If Not char_PACH = "" Then
-                            ReDim Preserve PACH_一括(0 To PACH_COUNT)
+                            ReDim Preserve PACH_一括(PACH_COUNT)
                             PACH_一括(PACH_COUNT) = char_PACH
                             PACH_COUNT = PACH_COUNT + 1
                         End If
@@ -951,10 +942,10 @@ Public Class 一括作成
 
         ' Lists 2 and 3 get a heading and a blank line, and the log (1) gets none.
         If L_No = 2 Then
-            copymsgtop = "データベース不一致ファイル" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+            copymsgtop = "データベース不一致ファイル" & vbCrLf & vbCrLf
 
         ElseIf L_No = 3 Then
-            copymsgtop = "重複ファイル" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+            copymsgtop = "重複ファイル" & vbCrLf & vbCrLf
 
         Else
             copymsgtop = ""
@@ -962,13 +953,12 @@ Public Class 一括作成
 
         For Each d As ListViewItem In listV.Items
 
-            copymsg = d.SubItems(0).Text & Chr(13) & Chr(10)
+            copymsg = d.SubItems(0).Text & vbCrLf
             copymsgALL = copymsgALL & copymsg
 
         Next
 
         Clipboard.SetText(copymsgtop & copymsgALL)
-        copymsgALL = ""
 
     End Sub
 
