@@ -11,11 +11,11 @@ Public Class 対応タイトル
         strLine = srTitle.ReadLine
         strLine = srTitle.ReadLine
 
+        Dim Supported As String
         Dim Title As String
-        Dim Work As String
-        Dim Model As String
         Dim Manufacturer As String
         Dim SaleDate As String
+        Dim Model As String
         Dim BGM As String
         Dim SE As String
         Dim PCM As String
@@ -28,51 +28,51 @@ Public Class 対応タイトル
             Dim DataArray() As String = strLine.Split(vbTab)
 
             Dim IndexNo As String = DataArray(0)
-            Title = DataArray(1)
-            Dim KanaTitle As String = DataArray(2)
-            Dim GRA As String = DataArray(3)
-            Dim COR As String = DataArray(4)
-            Work = DataArray(5)
-            Dim BoxNo As String = DataArray(6)
-            Model = DataArray(7)
-            Manufacturer = DataArray(8)
-            SaleDate = DataArray(9)
+            Supported = DataArray(1)
+            Dim CRC1 As String = DataArray(2)
+            Dim CRC2 As String = DataArray(3)
+            Dim CRC3 As String = DataArray(4)
+            Title = DataArray(5)
+            Dim Title2 As String = DataArray(6)
+            Manufacturer = DataArray(7)
+            SaleDate = DataArray(8)
+            Model = DataArray(9)
             PCM = DataArray(10)
-            Dim Genre As String = DataArray(11)
+            Dim PartNo As String = DataArray(11)
             ALL = DataArray(12)
             BGM = DataArray(13)
             SE = DataArray(14)
-            Dim Column15 As String = DataArray(15)
-            Dim Column16 As String = DataArray(16)
-            Dim Column17 As String = DataArray(17)
+            Dim LoadAddr As String = DataArray(15)
+            Dim InitAddr As String = DataArray(16)
+            Dim PlayAddr As String = DataArray(17)
 
-            Dim CC As String = DataArray(18)
-            Dim CW As String = DataArray(19)
-            Dim GP As String = DataArray(20)
-            Dim GT As String = DataArray(21)
+            Dim StackAddr As String = DataArray(18)
+            Dim RST00 As String = DataArray(19)
+            Dim RST08 As String = DataArray(20)
+            Dim RST10 As String = DataArray(21)
 
-            Dim CD As String = DataArray(22)
-            Dim CS As String = DataArray(23)
-            Dim GS As String = DataArray(24)
-            Dim RL As String = DataArray(25)
+            Dim RST18 As String = DataArray(22)
+            Dim RST20 As String = DataArray(23)
+            Dim RST28 As String = DataArray(24)
+            Dim RST30 As String = DataArray(25)
 
-            Dim HH As String = DataArray(26)
-            Dim BD As String = DataArray(27)
-            Dim TOM As String = DataArray(28)
-            Dim TC As String = DataArray(29)
-            Dim CP As String = DataArray(30)
-            Dim OH As String = DataArray(31)
-            Dim CH As String = DataArray(32)
-            Dim RC As String = DataArray(33)
-            Dim COWB As String = DataArray(34)
+            Dim RST38 As String = DataArray(26)
+            Dim BankFC As String = DataArray(27)
+            Dim BankFD As String = DataArray(28)
+            Dim BankFE As String = DataArray(29)
+            Dim BankFF As String = DataArray(30)
+            Dim Ver As String = DataArray(31)
+            Dim Pal As String = DataArray(32)
+            Dim SystemType As String = DataArray(33)
+            Dim SgcSize As String = DataArray(34)
 
-            Dim DO1 As String = DataArray(35)
-            Dim DO2 As String = DataArray(36)
-            Dim DO3 As String = DataArray(37)
+            Dim SoundAddr As String = DataArray(35)
+            Dim Commands As String = DataArray(36)
+            Dim Patches As String = DataArray(37)
 
 
-            ' Only rows whose second field is "〇" are listed. The displayed title comes from Work.
-            If Title = "〇" Then
+            ' Only rows whose second field is "〇" are listed.
+            If Supported = "〇" Then
                 ' Zero-padding keeps text sorting in numeric order, e.g. 7 becomes "0007", up to
                 ' 9999.
                 strCnt = i.ToString.PadLeft(4, "0")
@@ -82,7 +82,7 @@ Public Class 対応タイトル
                 Dim iSE As Integer = System.Convert.ToInt32(SE, 16)
 
                 ' Position in this array decides which header each value appears under.
-                Dim Lvstr() As String = {strCnt, Work, iBGM, iSE, iALL, PCM, SaleDate, Model, Manufacturer}
+                Dim Lvstr() As String = {strCnt, Title, iBGM, iSE, iALL, PCM, Model, Manufacturer, SaleDate}
 
                 Dim lvitem As New ListViewItem(Lvstr)
 
