@@ -210,7 +210,7 @@ Public Class メドレーゴエモン
 
 
         Dim FileHeader(127) As Byte
-        Dim ファイル名(), 曲名(), 大きさ() As Byte
+        Dim ドライバ(), バンク切替(), バンク切替呼出() As Byte
 
 
         FileHeader(0) = &H4E                    'N
@@ -228,30 +228,30 @@ Public Class メドレーゴエモン
         FileHeader(12) = &H0
         FileHeader(13) = &HD0
 
-        Dim アース(), 本体() As Byte
+        Dim バイト列(), 曲名() As Byte
 
 
-        本体 = System.Text.Encoding.GetEncoding(932).GetBytes("がんばれゴエモン 町BGM")
+        曲名 = System.Text.Encoding.GetEncoding(932).GetBytes("がんばれゴエモン 町BGM")
         ' Truncates or zero-pads the Shift-JIS bytes to 31, so text longer than 31 bytes is cut,
         ' possibly inside a two-byte character.
-        ReDim Preserve 本体(30)
-        For i = 0 To 本体.Length - 1
-            FileHeader(14 + i) = 本体(i)
+        ReDim Preserve 曲名(30)
+        For i = 0 To 曲名.Length - 1
+            FileHeader(14 + i) = 曲名(i)
         Next
         FileHeader(14 + 31) = &H20
 
-        アース = System.Text.Encoding.GetEncoding(932).GetBytes("1:ｶﾞﾝﾊﾞﾚｺﾞｴﾓﾝ  2:ｶﾞﾝﾊﾞﾚｺﾞｴﾓﾝ2")
-        ReDim Preserve アース(30)
-        For i = 0 To アース.Length - 1
-            FileHeader(14 + 32 + i) = アース(i)
+        バイト列 = System.Text.Encoding.GetEncoding(932).GetBytes("1:ｶﾞﾝﾊﾞﾚｺﾞｴﾓﾝ  2:ｶﾞﾝﾊﾞﾚｺﾞｴﾓﾝ2")
+        ReDim Preserve バイト列(30)
+        For i = 0 To バイト列.Length - 1
+            FileHeader(14 + 32 + i) = バイト列(i)
         Next
         FileHeader(14 + 32 + 31) = &H20
 
 
-        アース = System.Text.Encoding.GetEncoding(932).GetBytes("3:ﾜｲﾜｲﾜｰﾙﾄﾞ   4:ﾜｲﾜｲﾜｰﾙﾄﾞ2")
-        ReDim Preserve アース(30)
-        For i = 0 To アース.Length - 1
-            FileHeader(14 + 32 + 32 + i) = アース(i)
+        バイト列 = System.Text.Encoding.GetEncoding(932).GetBytes("3:ﾜｲﾜｲﾜｰﾙﾄﾞ   4:ﾜｲﾜｲﾜｰﾙﾄﾞ2")
+        ReDim Preserve バイト列(30)
+        For i = 0 To バイト列.Length - 1
+            FileHeader(14 + 32 + 32 + i) = バイト列(i)
         Next
         FileHeader(14 + 32 + 32 + 31) = &H20
 
@@ -286,43 +286,48 @@ Public Class メドレーゴエモン
         Dim Addend As Integer
 
         Addend = 0
-        ReDim ファイル名(192 - 1)
+        ReDim ドライバ(192 - 1)
 
-        Dim 特殊ファイル名4 = "6C 00 00 FF FF FF FF FF FF FF FF FF FF FF FF FF AA BD B0 D0 48 A9 C0 8D 17 40 68 0A 0A 0A 0A AA BD 70 D0 8D F8 5F BD 71 D0 8D F9 5F BD 72 D0 8D FA 5F BD 73 D0 8D FB 5F BD 74 D0 8D FC 5F BD 75 D0 8D FD 5F BD 76 D0 8D FE 5F BD 77 D0 8D FF 5F BD 78 D0 85 00 BD 79 D0 85 01 BD 7A D0 85 02 BD 7B D0 85 03 BD 7C D0 6C 02 00 FF FF FF FF FF FF 00 01 02 00 00 14 03 00 A9 E1 85 E1 28 FF FF FF 04 05 06 04 07 14 04 04 64 82 39 80 52 FF FF FF 08 09 0A 08 08 14 08 0B 00 80 20 86 5B FF FF FF 0C 0D 0E 0F 10 14 0C 11 32 C6 40 C6 9D FF FF FF 00 01 02 03 FF FF FF FF FF FF FF FF FF FF FF FF"
+        ' 6502 code and its per-game tables: PLAY at $D000 and INIT at $D010 (header bytes 10–13),
+        ' in the 4 KB bank &H14 that header byte 117 maps there.
+        Dim ドライバ16進 = "6C 00 00 FF FF FF FF FF FF FF FF FF FF FF FF FF AA BD B0 D0 48 A9 C0 8D 17 40 68 0A 0A 0A 0A AA BD 70 D0 8D F8 5F BD 71 D0 8D F9 5F BD 72 D0 8D FA 5F BD 73 D0 8D FB 5F BD 74 D0 8D FC 5F BD 75 D0 8D FD 5F BD 76 D0 8D FE 5F BD 77 D0 8D FF 5F BD 78 D0 85 00 BD 79 D0 85 01 BD 7A D0 85 02 BD 7B D0 85 03 BD 7C D0 6C 02 00 FF FF FF FF FF FF 00 01 02 00 00 14 03 00 A9 E1 85 E1 28 FF FF FF 04 05 06 04 07 14 04 04 64 82 39 80 52 FF FF FF 08 09 0A 08 08 14 08 0B 00 80 20 86 5B FF FF FF 0C 0D 0E 0F 10 14 0C 11 32 C6 40 C6 9D FF FF FF 00 01 02 03 FF FF FF FF FF FF FF FF FF FF FF FF"
         ' Each byte is read by stepping three characters, so the string must keep two hex digits
         ' per byte separated by single spaces, with exactly as many bytes as the loop count.
         For i = 0 To 192 - 1
-            ファイル名(i) = Convert.ToInt32(特殊ファイル名4.Substring(Addend, 2), 16)
+            ドライバ(i) = Convert.ToInt32(ドライバ16進.Substring(Addend, 2), 16)
             Addend += 3
         Next
 
 
         Addend = 0
-        ReDim アース(16 - 1)
+        ReDim バイト列(16 - 1)
 
-        Dim 特殊ファイル名5 = "02 02 02 02 02 02 02 02 00 0E 00 00 00 12 FF FF"
+        ' The bank numbers that the bank switch routine below reads from $FF10.
+        Dim バンク表16進 = "02 02 02 02 02 02 02 02 00 0E 00 00 00 12 FF FF"
         For i = 0 To 16 - 1
-            アース(i) = Convert.ToInt32(特殊ファイル名5.Substring(Addend, 2), 16)
+            バイト列(i) = Convert.ToInt32(バンク表16進.Substring(Addend, 2), 16)
             Addend += 3
         Next
 
 
         Addend = 0
-        ReDim 曲名(24 - 1)
+        ReDim バンク切替(24 - 1)
 
-        Dim 特殊ファイル名6 = "8C FF 7F 8E FE 7F A8 BE 10 FF 8E FA 5F E8 8E FB 5F AC FF 7F AE FE 7F 60"
+        ' A bank switch routine (it writes $5FFA and $5FFB) placed at $F98D.
+        Dim バンク切替16進 = "8C FF 7F 8E FE 7F A8 BE 10 FF 8E FA 5F E8 8E FB 5F AC FF 7F AE FE 7F 60"
         For i = 0 To 24 - 1
-            曲名(i) = Convert.ToInt32(特殊ファイル名6.Substring(Addend, 2), 16)
+            バンク切替(i) = Convert.ToInt32(バンク切替16進.Substring(Addend, 2), 16)
             Addend += 3
         Next
 
 
         Addend = 0
-        ReDim 大きさ(3 - 1)
+        ReDim バンク切替呼出(3 - 1)
 
-        Dim 特殊ファイル名7 = "20 8D F9"
+        ' JSR $F98D, written over two places in ROM4's code.
+        Dim バンク切替呼出16進 = "20 8D F9"
         For i = 0 To 3 - 1
-            大きさ(i) = Convert.ToInt32(特殊ファイル名7.Substring(Addend, 2), 16)
+            バンク切替呼出(i) = Convert.ToInt32(バンク切替呼出16進.Substring(Addend, 2), 16)
             Addend += 3
         Next
 
@@ -334,16 +339,16 @@ Public Class メドレーゴエモン
 
         ' These offsets include the 128-byte header, so 49704 lands at image offset 49576, inside
         ' the ROM4 block that starts at 49152.
-        System.Array.Copy(大きさ, 0, NSF_ROM, 49704, 大きさ.Length)
-        System.Array.Copy(大きさ, 0, NSF_ROM, 50451, 大きさ.Length)
+        System.Array.Copy(バンク切替呼出, 0, NSF_ROM, 49704, バンク切替呼出.Length)
+        System.Array.Copy(バンク切替呼出, 0, NSF_ROM, 50451, バンク切替呼出.Length)
 
 
-        System.Array.Copy(曲名, 0, NSF_ROM, 72205, 曲名.Length)
-        System.Array.Copy(アース, 0, NSF_ROM, 73616, アース.Length)
+        System.Array.Copy(バンク切替, 0, NSF_ROM, 72205, バンク切替.Length)
+        System.Array.Copy(バイト列, 0, NSF_ROM, 73616, バイト列.Length)
 
-        ' 82048 is 128 + 81920, so this 192-byte table sits directly after the image; the rest of
+        ' 82048 is 128 + 81920, so this 192-byte driver sits directly after the image; the rest of
         ' the 82480-byte array stays zero.
-        System.Array.Copy(ファイル名, 0, NSF_ROM, 82048, ファイル名.Length)
+        System.Array.Copy(ドライバ, 0, NSF_ROM, 82048, ドライバ.Length)
 
 
         SaveFileDialog1.FileName = "がんばれゴエモン 町BGM"
