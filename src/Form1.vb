@@ -103,7 +103,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub TextBox_ファイル名_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragDrop
+    Private Sub Form1_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragDrop
         Try
             'ドロップされたファイル名を取得
             FullFileName = e.Data.GetData(DataFormats.FileDrop)(0)
@@ -114,7 +114,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub TextBox_ファイル名_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter
+    Private Sub Form1_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter
         'マウスポインタの形状を「コピー」にする
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy

@@ -27,7 +27,7 @@ Public Class メドレーゴエモン
     ''' <summary>
     ''' Only the first dropped file is handled.
     ''' </summary>
-    Private Sub TextBox_ファイル名_DragDrop(sender As Object, e As DragEventArgs) Handles Me.DragDrop
+    Private Sub メドレーゴエモン_DragDrop(sender As Object, e As DragEventArgs) Handles Me.DragDrop
 
 
         'ドロップされたファイル名の配列を取得
@@ -38,7 +38,7 @@ Public Class メドレーゴエモン
 
     End Sub
 
-    Private Sub TextBox_ファイル名_DragEnter(sender As Object, e As DragEventArgs) Handles Me.DragEnter
+    Private Sub メドレーゴエモン_DragEnter(sender As Object, e As DragEventArgs) Handles Me.DragEnter
 
         'ドラッグされたデータの中にファイルが含まれているかチェック
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then

@@ -39,7 +39,7 @@ Public Class 一括作成
     End Sub
 
     'フォルダ元参照
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_参照元.Click
+    Private Sub Button_参照元_Click(sender As Object, e As EventArgs) Handles Button_参照元.Click
         Dim fd As New FolderBrowserDialog
 
         fd.Description = "GG-ROMファイルがあるフォルダを指定してください。"
@@ -86,7 +86,7 @@ Public Class 一括作成
     End Sub
 
     'フォルダ先参照
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button_参照先.Click
+    Private Sub Button_参照先_Click(sender As Object, e As EventArgs) Handles Button_参照先.Click
         Dim fd As New FolderBrowserDialog
 
         fd.Description = "作成ファイルを保存する空のフォルダを指定してください。"

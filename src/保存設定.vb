@@ -1,6 +1,6 @@
 Public Class 保存設定
 
-    Private Sub Form6_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub 保存設定_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'コンボボックス
         ComboBox_ファイル語尾_曲数.Items.Add("ALL数")
         ' Item order is fixed: index 0 (all) maps to ファイル語尾_曲数2 = True and index 1 to False. Items

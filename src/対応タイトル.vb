@@ -1,6 +1,6 @@
 Imports System.IO
 Public Class 対応タイトル
-    Private Sub Form4_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub 対応タイトル_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ListView_KSS.BeginUpdate()
 
         Dim srTitle As StringReader
@@ -106,7 +106,7 @@ Public Class 対応タイトル
     End Sub
 
     ''ColumnHeaderをクリックした時の動作
-    Private Sub ListView_NES_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView_KSS.ColumnClick
+    Private Sub ListView_KSS_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView_KSS.ColumnClick
         ' Static keeps one direction flag per column (0 to 8) between clicks, so each column
         ' toggles on its own.
         Static OderFlg(8) As Integer
